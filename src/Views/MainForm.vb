@@ -58,7 +58,7 @@ Partial Class MainForm
     ''' <summary>
     ''' InitializeTabs must have run first, or JobSource is Nothing and the call fails.
     ''' </summary>
-    Public Function GetJobList() As List(Of l.FileEntry)
+    Public Function GetJobList() As List(Of FileEntry)
         Return CType(JobSource, FileListTool.MainForm).GetFileEntries()
     End Function
 
@@ -164,6 +164,19 @@ Partial Class MainForm
     End Sub
 
     ''' <summary>
+    ''' Appends the page to the navigation list and moves the index to it.
+    ''' </summary>
+    Private Sub TabControlList_Add(ByVal page As Object)
+        If TabControlList Is Nothing Then
+            ReDim TabControlList(0)
+        Else
+            ReDim Preserve TabControlList(TabControlList.Length)
+        End If
+        TabControlList(TabControlList.Length - 1) = page
+        TabControlList_Index = TabControlList.Length - 1
+    End Sub
+
+    ''' <summary>
     ''' offset moves within the list of visited pages. A move past either end is ignored and leaves
     ''' the index unchanged.
     ''' </summary>
@@ -193,7 +206,7 @@ Partial Class MainForm
     Private Sub 解锁限制UToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles 解锁限制UToolStripMenuItem.Click
         ' The order form opens only while T_IsAvailable is False.
         If Not u.LicenseManager.T_IsAvailable Then
-            Dim s As New Ordering.OrderForm
+            Dim s As New ad.OrderForm
             s.ShowDialog()
         Else
             Dim box As New BSCGV.DBoxTS("", "")

@@ -139,7 +139,7 @@ Partial Class OrderForm
         Me.WebBrowser1.Name = StringTable.cnk(10912)
         Me.WebBrowser1.Size = New System.Drawing.Size(92, 56)
         Me.WebBrowser1.TabIndex = 10
-        Me.WebBrowser1.Url = New System.Uri("http://www.selvatra.com/trading/webcode.php", System.UriKind.Relative)
+        Me.WebBrowser1.Url = New System.Uri("http://www.selvatra.com/trading/webcode.php", System.UriKind.Absolute)
         Me.WebBrowser1.Visible = False
         '
         'BackgroundWorker2

@@ -29,10 +29,10 @@ Friend Class OrderForm
 
     Private Sub OrderForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Timer1.Start()
-        For 循环索引 As Integer = 0 To LicenseManager.abj.Length - 1
-            If LicenseManager.abj(循环索引) <> "" Then
+        For 循环索引 As Integer = 0 To LicenseManager.IsAvailableArray.Length - 1
+            If LicenseManager.IsAvailableArray(循环索引) <> "" Then
                 ' The text box stays empty when no entry is present.
-                Me.BsTextBoxEX1.Text = BSCGV.BSMD5.Getstrmd5(LicenseManager.abj(循环索引) & StringTable.cnk(6738))
+                Me.BsTextBoxEX1.Text = BSCGV.BSMD5.Getstrmd5(LicenseManager.IsAvailableArray(循环索引) & StringTable.cnk(6738))
                 Exit For
             End If
         Next
@@ -91,9 +91,9 @@ Friend Class OrderForm
     ''' </summary>
     Private Function 注册列表() As String
         Dim 结果 As String = Nothing
-        For KS As Integer = 0 To LicenseManager.abj.Length - 1
-            If LicenseManager.abj(KS) <> "" Then
-                结果 = BSCGV.BSMD5.Getstrmd5(LicenseManager.abj(KS) & StringTable.cnk(6738))
+        For KS As Integer = 0 To LicenseManager.IsAvailableArray.Length - 1
+            If LicenseManager.IsAvailableArray(KS) <> "" Then
+                结果 = BSCGV.BSMD5.Getstrmd5(LicenseManager.IsAvailableArray(KS) & StringTable.cnk(6738))
                 Exit For
             End If
         Next
@@ -101,7 +101,7 @@ Friend Class OrderForm
     End Function
 
     Private Sub 注册表格(sender As Object, e As EventArgs) Handles BsButton1.Click
-        If LicenseManager.abl() Then
+        If LicenseManager.CheckUnlock() Then
             Dim dbts2 As New BSCGV.DBoxTS(StringTable.cnk(6750), StringTable.cnk(11230))
             dbts2.ShowDialog()
             Return
@@ -167,7 +167,7 @@ Friend Class OrderForm
                     条码窗体.ShowDialog()
                     ' The license is checked again once the QR dialog closes. Only success shows a
                     ' message, and the button comes back either way.
-                    If LicenseManager.abl() Then
+                    If LicenseManager.CheckUnlock() Then
                         Dim dbok As New BSCGV.DBoxOK(StringTable.cnk(10068), StringTable.cnk(11498))
                         dbok.ShowDialog()
                     End If
@@ -200,7 +200,7 @@ Friend Class OrderForm
     End Sub
 
     Private Sub 购买(sender As Object, e As EventArgs) Handles BsButtonEX2.Click
-        If LicenseManager.abl() Then
+        If LicenseManager.CheckUnlock() Then
             Dim dbts2 As New BSCGV.DBoxTS(StringTable.cnk(6750), StringTable.cnk(11230))
             dbts2.ShowDialog()
             Return
@@ -214,7 +214,7 @@ Friend Class OrderForm
             ' saved too.
             BSCGV.BSini.WriteINI(StringTable.cnk(6708), StringTable.cnk(6724), a.FanHuiCanShu1.Trim())
             BSCGV.BSini.SetRegEditCDK(a.FanHuiCanShu1.Trim())
-            If LicenseManager.abl() Then
+            If LicenseManager.CheckUnlock() Then
                 Dim dbok As New BSCGV.DBoxOK(StringTable.cnk(10068), StringTable.cnk(11602))
                 dbok.ShowDialog()
             Else
@@ -226,7 +226,7 @@ Friend Class OrderForm
 
     '点击事件
     Private Sub 在线注册(sender As Object, e As EventArgs) Handles BsButtonEX1.Click
-        If LicenseManager.abl() Then
+        If LicenseManager.CheckUnlock() Then
             Dim dbts2 As New BSCGV.DBoxTS(StringTable.cnk(6750), StringTable.cnk(11230))
             dbts2.ShowDialog()
             Return
@@ -239,7 +239,7 @@ Friend Class OrderForm
         If 订单.ZhiFuZhuangTai = StringTable.cnk(11534) And 订单.ActivationCode <> "" Then
             BSCGV.BSini.WriteINI(StringTable.cnk(6708), StringTable.cnk(6724), 订单.ActivationCode)
             BSCGV.BSini.SetRegEditCDK(订单.ActivationCode)
-            If LicenseManager.abl() Then
+            If LicenseManager.CheckUnlock() Then
                 Dim dbok As New BSCGV.DBoxOK(StringTable.cnk(10068), StringTable.cnk(11544))
                 dbok.ShowDialog()
             Else

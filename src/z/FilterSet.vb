@@ -1,0 +1,12 @@
+Namespace z
+''' <summary>
+''' A plain page; nothing opens it yet (MainForm.ShowFilteredTab has no caller).
+''' </summary>
+Friend Class FilterSet
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        Me.Text = "筛选设置"
+    End Sub
+End Class
+End Namespace
