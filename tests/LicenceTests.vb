@@ -24,6 +24,20 @@ Public Class LicenceTests
     End Sub
 
     <Fact>
+    Public Sub UnlockMenuGivesABoxInsteadOfTheOrderFormOnceUnlocked()
+        RunOnUi(Sub()
+                    Dim window As Views.MainForm = ShownMainWindow()
+                    u.LicenseManager.T_IsAvailable = True
+                    Try
+                        Dim boxes = Answering(Sub(box) box.Close(), Sub() window.解锁限制UToolStripMenuItem.PerformClick())
+                        Assert.IsType(Of BSCGV.DBoxTS)(Assert.Single(boxes))
+                    Finally
+                        u.LicenseManager.T_IsAvailable = False
+                    End Try
+                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LicenseReaderAnswersARefusalWithItsDefaults()
         Dim order As New PaymentOrder()
         Assert.Equal("", LicenseReader.ReadProductCode(order, order))
