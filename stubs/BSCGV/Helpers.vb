@@ -30,18 +30,17 @@ Namespace BSCGV
             Dim sectionAt As Integer = lines.IndexOf("[" & section & "]")
             If sectionAt < 0 Then
                 lines.Add("[" & section & "]")
-                lines.Add(key & "=" & value)
+                sectionAt = lines.Count - 1
+            End If
+            ' The key's line in the section, or the end of the section when the key is new.
+            Dim i As Integer = sectionAt + 1
+            Do While i < lines.Count AndAlso Not lines(i).StartsWith("[") AndAlso Not lines(i).StartsWith(key & "=")
+                i += 1
+            Loop
+            If i < lines.Count AndAlso lines(i).StartsWith(key & "=") Then
+                lines(i) = key & "=" & value
             Else
-                Dim i As Integer = sectionAt + 1
-                Do While i < lines.Count AndAlso Not lines(i).StartsWith("[")
-                    If lines(i).StartsWith(key & "=") Then Exit Do
-                    i += 1
-                Loop
-                If i < lines.Count AndAlso lines(i).StartsWith(key & "=") Then
-                    lines(i) = key & "=" & value
-                Else
-                    lines.Insert(i, key & "=" & value)
-                End If
+                lines.Insert(i, key & "=" & value)
             End If
             File.WriteAllLines(IniPath, lines, Encoding.UTF8)
         End Sub
