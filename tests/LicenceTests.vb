@@ -38,6 +38,21 @@ Public Class LicenceTests
     End Sub
 
     <Fact>
+    Public Sub UnlockMenuOpensTheOrderFormWhosePriceStepIsRefused()
+        RunOnUi(Sub()
+                    Dim window As Views.MainForm = ShownMainWindow()
+                    Dim boxes = Answering(Sub(modal)
+                                              If TypeOf modal Is BSCGV.DBoxERR Then modal.Close()
+                                          End Sub,
+                                          Sub() window.解锁限制UToolStripMenuItem.PerformClick())
+                    Assert.Equal({GetType(ad.OrderForm), GetType(BSCGV.DBoxERR)}, boxes.Select(Function(b) b.GetType()).ToArray())
+                    Assert.Equal(StringTable.cnk(11154), CType(boxes(1), BSCGV.DBoxERR).MessageLabel.Text)
+                    Assert.False(boxes(0).Visible)
+                    Assert.False(u.LicenseManager.T_IsAvailable)
+                End Sub)
+    End Sub
+
+    <Fact>
     Public Sub LicenseReaderAnswersARefusalWithItsDefaults()
         Dim order As New PaymentOrder()
         Assert.Equal("", LicenseReader.ReadProductCode(order, order))
@@ -57,8 +72,8 @@ Public Class LicenceTests
                     u.LicenseManager.IsAvailableArray = {"", "board-7", "host"}
                     Using form As New ad.OrderForm()
                         form.Show()
-                        ' The price step reads the order page through WebBrowser, which has no engine
-                        ' under Mono; it is stopped before it runs.
+                        ' The price step would close the form through the service's refusal; it is
+                        ' stopped before it runs, so that the buttons can be used.
                         form.Timer1.Stop()
                         Assert.Equal(Md5Hex("board-7" & StringTable.cnk(6738)), form.BsTextBoxEX1.Text)
 

@@ -13,6 +13,8 @@ Friend Module UiThread
     Private ReadOnly worker As Thread = StartWorker()
 
     Private Function StartWorker() As Thread
+        ' Mono's WebBrowser then loads the browser engine stand-in, as the start command has it do.
+        Environment.SetEnvironmentVariable("MONO_BROWSER_ENGINE", "webkit")
         Dim t As New Thread(Sub()
                                 For Each item As Action In work.GetConsumingEnumerable()
                                     item()
