@@ -52,6 +52,12 @@ Public Class SpreadsheetExporterTests
         Assert.Equal(1, second.LastRowNum)
         Assert.Equal("序号", second.GetRow(0).GetCell(0).StringCellValue)
         Assert.Equal("60001", second.GetRow(1).GetCell(0).StringCellValue)
+
+        ' 100,000 rows fill two files; no third one holds the header alone.
+        Dim more As String = Path.Combine(folder, "more.xls")
+        Assert.True(SpreadsheetExporter.TryExportWorkbook(NumberTable(100000), more, errorInfo))
+        Assert.Equal(40000, XlsSheet(more & StringTable.cnk(4964) & "1" & StringTable.cnk(4970)).LastRowNum)
+        Assert.False(File.Exists(more & StringTable.cnk(4964) & "2" & StringTable.cnk(4970)))
     End Sub
 
     <Fact>
@@ -63,6 +69,19 @@ Public Class SpreadsheetExporterTests
         Assert.False(IO.File.Exists(file))
         Assert.False(SpreadsheetExporter.TryImportToDataTable(file, New DataTable(), errorInfo))
         Assert.Equal(StringTable.cnk(5050), errorInfo)
+    End Sub
+
+    <Fact>
+    Public Sub AFailedWriteIsReportedAndLeavesTheFileClosed()
+        ' A link to /dev/full takes no bytes: the write fails as on a full disk.
+        Dim file As String = Path.Combine(folder, "full.xlsx")
+        Diagnostics.Process.Start("ln", "-s /dev/full " & file).WaitForExit()
+        Dim errorInfo As String = ""
+        Assert.False(SpreadsheetExporter.TryExportWorkbook(NumberTable(1), file, errorInfo))
+        Assert.Contains("IOException", errorInfo)
+        ' A handle left open would refuse this unshared open.
+        Using New FileStream(file, FileMode.Open, FileAccess.Write, FileShare.None)
+        End Using
     End Sub
 
     <Fact>

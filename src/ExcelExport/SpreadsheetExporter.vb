@@ -115,10 +115,9 @@ Namespace ExcelExport
             Dim rowTotal As Long = 0
             Dim pageCount As Long = 0
             Dim table As DataTable = DirectCast(targetData, DataTable)
-            ' CLng rounds the floating quotient, so pages 0 to pageCount always cover every row.
-            ' For example, 90,000 rows give 89,999 / 60,000 ≈ 1.5, which rounds to 1, so two files
-            ' are written.
-            pageCount = CLng((table.Rows.Count - 1) / 60000)
+            ' Integer division drops the fraction, so pages 0 to pageCount cover every row and no
+            ' more. For example, 100,000 rows give 99,999 \ 60,000 = 1, so two files are written.
+            pageCount = CLng((table.Rows.Count - 1) \ 60000)
             rowTotal = table.Rows.Count
 
             For page As Long = 0 To pageCount
@@ -173,10 +172,14 @@ Namespace ExcelExport
             Dim fs As New FileStream(CStr(filePath), FileMode.Create, FileAccess.Write)
             ' ToArray copies the whole stream no matter where its position is.
             Dim data As Byte() = DirectCast(stream, MemoryStream).ToArray()
-            fs.Write(data, 0, data.Length)
-            fs.Flush()
-            fs.Close()
-            fs.Dispose()
+            Try
+                fs.Write(data, 0, data.Length)
+                fs.Flush()
+            Finally
+                ' A failed write still closes the file before its error goes to the caller.
+                fs.Close()
+                fs.Dispose()
+            End Try
             data = Nothing
             ret = True
             Return ret
