@@ -77,7 +77,7 @@ Public Class LicenceTests
                         form.Timer1.Stop()
                         Assert.Equal(Md5Hex("board-7" & StringTable.cnk(6738)), form.BsTextBoxEX1.Text)
 
-                        ' 购买: a blank code is refused and the dialog stays; a code is stored trimmed, then refused.
+                        ' 购买: a blank code is refused by a box that is then released, and the dialog stays; a code is stored trimmed, then refused.
                         Dim stayedOpen As Boolean = False
                         Dim boxes = Answering(Sub(modal)
                                                   Dim input = TryCast(modal, App.Dialogs.InputDialog)
@@ -94,6 +94,7 @@ Public Class LicenceTests
                                               Sub() form.BsButtonEX2.PerformClick())
                         Assert.True(stayedOpen)
                         Assert.Equal({GetType(App.Dialogs.InputDialog), GetType(BSCGV.DBoxTS), GetType(BSCGV.DBoxERR)}, boxes.Select(Function(b) b.GetType()).ToArray())
+                        Assert.True(boxes(1).IsDisposed)
                         Assert.Equal(StringTable.cnk(11616), CType(boxes(2), BSCGV.DBoxERR).MessageLabel.Text)
                         Assert.Equal("CODE-1234", StoredCode())
                         Assert.False(u.LicenseManager.T_IsAvailable)

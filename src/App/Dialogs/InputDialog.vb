@@ -33,6 +33,7 @@ Friend Class InputDialog
         If 为空 Then
             Dim 提示框 As New BSCGV.DBoxTS("", "")
             提示框.ShowDialog()
+            提示框.Dispose()
             Exit Sub
         End If
         ' Set only on confirm, so after No this field keeps its previous value.
