@@ -2,7 +2,6 @@ Imports System.IO
 Imports NPOI.XSSF.UserModel
 Imports NPOI.HSSF.UserModel
 Imports ExcelUtility
-Imports ExcelUtility.Base
 
 Namespace ExcelExport
 

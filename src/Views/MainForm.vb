@@ -5,7 +5,6 @@ Imports System.Runtime.InteropServices
 Imports BSCGV.BSTabPage
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
-Imports System.Data.SQLite
 Imports System.Windows.Forms
 
 
