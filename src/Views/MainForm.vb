@@ -187,10 +187,6 @@ Partial Class MainForm
             Return
         End If
         Me.TabControl1.TabPages.SetToTabPackShow(TabControlList(TabControlList_Index + offset))
-        Try
-            Dim page As BSCg.BSTabPage.TabPage = TabControlList(TabControlList_Index + offset)
-        Catch ex As Exception
-        End Try
         ' The index moves only after the page is shown.
         TabControlList_Index = TabControlList_Index + offset
     End Sub
