@@ -26,8 +26,8 @@ Partial Class OrderForm
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
-        Me.BsPanel1 = New BSCg.BS.CG.WindowUI.BSPanel
-        Me.BsButton1 = New BSCg.BS.CG.WindowUI.BSButton
+        Me.BsPanel1 = New BSCGV.BS.CG.WindowUI.BSPanel
+        Me.BsButton1 = New BSCGV.BS.CG.WindowUI.BSButton
         Me.Label4 = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
@@ -74,7 +74,7 @@ Partial Class OrderForm
         '
         'BsButton1
         '
-        Me.BsButton1.BSColorMode = BSCg.BS.CG.WindowUI.BSButton.BSCOLORTYPR.DefaultControlColor
+        Me.BsButton1.BSColorMode = BSCGV.BS.CG.WindowUI.BSButton.BSCOLORTYPR.DefaultControlColor
         Me.BsButton1.BSDefaultControlColor = System.Drawing.Color.FromArgb(CType(CType(65, Byte), Integer), CType(CType(132, Byte), Integer), CType(CType(188, Byte), Integer))
         Me.BsButton1.BSDefaultTxtColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.BsButton1.BSFocusedControlColor = System.Drawing.Color.FromArgb(CType(CType(25, Byte), Integer), CType(CType(112, Byte), Integer), CType(CType(168, Byte), Integer))
@@ -313,11 +313,11 @@ Partial Class OrderForm
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents BsPanel1 As BSCg.BS.CG.WindowUI.BSPanel
+    Friend WithEvents BsPanel1 As BSCGV.BS.CG.WindowUI.BSPanel
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents BsButton1 As BSCg.BS.CG.WindowUI.BSButton
+    Friend WithEvents BsButton1 As BSCGV.BS.CG.WindowUI.BSButton
     Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker

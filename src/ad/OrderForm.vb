@@ -113,10 +113,10 @@ Friend Class OrderForm
         Dim 当前值 As Decimal = CDec(Val(Me.Label3.Text))
         验证码网址 = 谷歌云服务器(当前值)
         If 验证码网址.Trim() = "" Then
-            Dim dbts1 As New BSCg.DBoxTS(StringTable.cnk(6750), StringTable.cnk(11246))
+            Dim dbts1 As New BSCGV.DBoxTS(StringTable.cnk(6750), StringTable.cnk(11246))
             dbts1.ShowDialog()
         ElseIf 当前值 <= 0 Then
-            Dim dbts1 As New BSCg.DBoxTS(StringTable.cnk(6750), StringTable.cnk(11246))
+            Dim dbts1 As New BSCGV.DBoxTS(StringTable.cnk(6750), StringTable.cnk(11246))
             dbts1.ShowDialog()
         Else
             Dim 文档 As HtmlDocument = Me.WebBrowser1.Document
@@ -181,7 +181,7 @@ Friend Class OrderForm
         ' button is enabled again.
         If 下一次启动时间 >= 200 Then
             Me.Timer2.Stop()
-            Dim dbts1 As New BSCg.DBoxTS(StringTable.cnk(6750), StringTable.cnk(11512))
+            Dim dbts1 As New BSCGV.DBoxTS(StringTable.cnk(6750), StringTable.cnk(11512))
             dbts1.ShowDialog()
             Me.BsButton1.Enabled = True
         End If
