@@ -6,14 +6,14 @@ Public Class PagesTests
         RunOnUi(Sub()
                     Dim window As Views.MainForm = ShownMainWindow()
                     window.查看帮助HToolStripMenuItem.PerformClick()
-                    Dim help = window.OptionsTab
+                    Dim help = window.HelpTab
                     Assert.Same(help, window.TabControl1.SelectedTab)
-                    Assert.IsType(Of App.Forms.MainForm)(window.OptionSource)
+                    Assert.IsType(Of App.Forms.MainForm)(window.HelpSource)
                     Assert.Equal("查看帮助", CType(help, TabPage).Text)
 
-                    window.InitializeTabs()
+                    window.ShowFileListTab()
                     window.查看帮助HToolStripMenuItem.PerformClick()
-                    Assert.Same(help, window.OptionsTab)
+                    Assert.Same(help, window.HelpTab)
                     Assert.Same(help, window.TabControl1.SelectedTab)
                     Assert.Single(window.TabControl1.Controls.Cast(Of TabPage)().Where(Function(p) p.Text = "查看帮助"))
 
@@ -21,8 +21,8 @@ Public Class PagesTests
                     Assert.True(PumpUntil(Function() CType(help, TabPage).IsDisposed))
                     Assert.DoesNotContain(CType(help, TabPage), window.TabControl1.Controls.Cast(Of TabPage)())
                     window.查看帮助HToolStripMenuItem.PerformClick()
-                    Assert.NotSame(help, window.OptionsTab)
-                    Assert.Same(window.OptionsTab, window.TabControl1.SelectedTab)
+                    Assert.NotSame(help, window.HelpTab)
+                    Assert.Same(window.HelpTab, window.TabControl1.SelectedTab)
                 End Sub)
     End Sub
 
@@ -30,8 +30,8 @@ Public Class PagesTests
     Public Sub SettingsPageRefusesToClose()
         RunOnUi(Sub()
                     Dim window As Views.MainForm = ShownMainWindow()
-                    window.ShowPendingTab()
-                    Dim settings = window.PendingTab
+                    window.ShowSettingsTab()
+                    Dim settings = window.SettingsTab
                     window.TabControl1.CloseShownPage()
                     Application.DoEvents()
                     Assert.False(CType(settings, TabPage).IsDisposed)

@@ -59,7 +59,7 @@ Friend Class MainForm
 
     Private Sub BsButtonEX4_Click(sender As System.Object, e As System.EventArgs) Handles BsButtonEX4.Click
         '下一步
-        My.Forms.Views_MainForm.ShowPendingTab()
+        My.Forms.Views_MainForm.ShowSettingsTab()
     End Sub
 End Class
 End Namespace

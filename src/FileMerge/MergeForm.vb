@@ -44,13 +44,13 @@ Friend Class MergeForm
 
     Private Sub BsButtonEX1_Click(sender As System.Object, e As System.EventArgs) Handles BsButtonEX1.Click
         '上一步
-        My.Forms.Views_MainForm.ShowPendingTab()
+        My.Forms.Views_MainForm.ShowSettingsTab()
     End Sub
 
     Private Sub BsButtonEX2_Click(sender As System.Object, e As System.EventArgs) Handles BsButtonEX2.Click
         '开始合并
         Dim 错误 As String = ""
-        Dim 输出路径 As String = MergeFiles(My.Forms.Views_MainForm.GetPageSource(), My.Forms.Views_MainForm.GetJobList(), 错误)
+        Dim 输出路径 As String = MergeFiles(My.Forms.Views_MainForm.GetExportSettings(), My.Forms.Views_MainForm.GetFileEntries(), 错误)
         If 输出路径 Is Nothing Then
             Dim 提示框 As New BSCGV.DBoxTS("提示", "请先在文件列表中添加要合并的Excel文件。")
             提示框.ShowDialog()

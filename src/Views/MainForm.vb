@@ -12,27 +12,27 @@ Namespace Views
 Partial Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Public JobSource As Object
-    Public ActiveTab As Object
-    Public Loaded As Boolean
-    Public PageSource As Object
-    Public PendingTab As Object
-    Public Refreshed As Boolean
-    Public CacheSource As Object
-    Public CachedTab As Object
-    Public CacheLoaded As Boolean
+    Public FileListSource As Object
+    Public FileListTab As Object
+    Public FileListLoaded As Boolean
+    Public SettingsSource As Object
+    Public SettingsTab As Object
+    Public SettingsLoaded As Boolean
+    Public RunSource As Object
+    Public RunTab As Object
+    Public RunLoaded As Boolean
     Public FilterSource As Object
-    Public FilteredTab As Object
-    Public FilterApplied As Boolean
+    Public FilterTab As Object
+    Public FilterLoaded As Boolean
     Public TemplateSource As Object
     Public TemplateTab As Object
-    Public TemplateApplied As Boolean
+    Public TemplateLoaded As Boolean
     Private TabControlList() As Object
     Private TabControlList_Index As Integer = -1
     Private TabControlList_A As IntPtr
-    Public OptionSource As Object
-    Public OptionsTab As Object
-    Public OptionsApplied As Boolean
+    Public HelpSource As Object
+    Public HelpTab As Object
+    Public HelpLoaded As Boolean
 
     <DllImport("QueryInformation32.dll", EntryPoint:="HearID32", ExactSpelling:=True, CharSet:=CharSet.Ansi, SetLastError:=True)> _
     Private Shared Function HearID32() As IntPtr
@@ -47,109 +47,109 @@ Partial Class MainForm
     ''' All pages are added in this order, so the file list page is added last. The licence read
     ''' starts only after the pages exist.
     ''' </summary>
-    Private Sub DataEXCELManage_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        ShowCachedTab()
-        ShowPendingTab()
-        InitializeTabs()
+    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        ShowRunTab()
+        ShowSettingsTab()
+        ShowFileListTab()
         BackgroundWorker1.RunWorkerAsync()
     End Sub
 
     ''' <summary>
-    ''' InitializeTabs must have run first, or JobSource is Nothing and the call fails.
+    ''' ShowFileListTab must have run first, or FileListSource is Nothing and the call fails.
     ''' </summary>
-    Public Function GetJobList() As List(Of FileEntry)
-        Return CType(JobSource, FileListTool.MainForm).GetFileEntries()
+    Public Function GetFileEntries() As List(Of FileEntry)
+        Return CType(FileListSource, FileListTool.MainForm).GetFileEntries()
     End Function
 
     ''' <summary>
-    ''' ShowPendingTab must have run first, so that PageSource holds the merging form.
+    ''' ShowSettingsTab must have run first, so that SettingsSource holds the settings form.
     ''' </summary>
-    Public Function GetPageSource() As MailMerge.MailMergeJob
-        Return CType(PageSource, App.Merging.MergeForm).BuildExportSettings()
+    Public Function GetExportSettings() As MailMerge.MailMergeJob
+        Return CType(SettingsSource, App.Merging.MergeForm).BuildExportSettings()
     End Function
 
     ''' <summary>
-    ''' Loaded is set only when the page is first built. Once it is True, ActiveTab holds a page. If
-    ''' the user closed that page, it is disposed, so a fresh form is built instead of showing a
-    ''' dead one.
+    ''' FileListLoaded is set only when the page is first built. Once it is True, FileListTab holds a
+    ''' page. If the user closed that page, it is disposed, so a fresh form is built instead of
+    ''' showing a dead one.
     ''' </summary>
-    Public Sub InitializeTabs()
-        If Loaded = False Then
-            JobSource = New FileListTool.MainForm
-            ActiveTab = Me.TabControl1.TabPages.Add(JobSource)
-            Loaded = True
+    Public Sub ShowFileListTab()
+        If FileListLoaded = False Then
+            FileListSource = New FileListTool.MainForm
+            FileListTab = Me.TabControl1.TabPages.Add(FileListSource)
+            FileListLoaded = True
         Else
-            If CType(ActiveTab, BSCGV.BSTabPage.TabPage).IsDisposed = False Then
-                Me.TabControl1.TabPages.SetToTabPackShow(ActiveTab)
+            If CType(FileListTab, BSCGV.BSTabPage.TabPage).IsDisposed = False Then
+                Me.TabControl1.TabPages.SetToTabPackShow(FileListTab)
             Else
-                JobSource = New FileListTool.MainForm
-                ActiveTab = Me.TabControl1.TabPages.Add(JobSource)
-                Me.TabControl1.TabPages.SetToTabPackShow(ActiveTab)
+                FileListSource = New FileListTool.MainForm
+                FileListTab = Me.TabControl1.TabPages.Add(FileListSource)
+                Me.TabControl1.TabPages.SetToTabPackShow(FileListTab)
             End If
         End If
         ' Each call adds the page to the navigation list, even when the page was already open.
-        TabControlList_Add(ActiveTab)
+        TabControlList_Add(FileListTab)
     End Sub
 
     ''' <summary>
-    ''' Same pattern as InitializeTabs, with Refreshed and PendingTab.
+    ''' Same pattern as ShowFileListTab, with SettingsLoaded and SettingsTab.
     ''' </summary>
-    Public Sub ShowPendingTab()
-        If Refreshed = False Then
-            PageSource = New App.Merging.MergeForm
-            PendingTab = Me.TabControl1.TabPages.Add(PageSource)
-            Refreshed = True
+    Public Sub ShowSettingsTab()
+        If SettingsLoaded = False Then
+            SettingsSource = New App.Merging.MergeForm
+            SettingsTab = Me.TabControl1.TabPages.Add(SettingsSource)
+            SettingsLoaded = True
         Else
-            If CType(PendingTab, BSCGV.BSTabPage.TabPage).IsDisposed = False Then
-                Me.TabControl1.TabPages.SetToTabPackShow(PendingTab)
+            If CType(SettingsTab, BSCGV.BSTabPage.TabPage).IsDisposed = False Then
+                Me.TabControl1.TabPages.SetToTabPackShow(SettingsTab)
             Else
-                PageSource = New App.Merging.MergeForm
-                PendingTab = Me.TabControl1.TabPages.Add(PageSource)
-                Me.TabControl1.TabPages.SetToTabPackShow(PendingTab)
+                SettingsSource = New App.Merging.MergeForm
+                SettingsTab = Me.TabControl1.TabPages.Add(SettingsSource)
+                Me.TabControl1.TabPages.SetToTabPackShow(SettingsTab)
             End If
         End If
-        TabControlList_Add(PendingTab)
+        TabControlList_Add(SettingsTab)
     End Sub
 
-    Public Sub ShowCachedTab()
-        If CacheLoaded = False Then
-            CacheSource = New FileMerge.MergeForm
-            CachedTab = Me.TabControl1.TabPages.Add(CacheSource)
-            CacheLoaded = True
+    Public Sub ShowRunTab()
+        If RunLoaded = False Then
+            RunSource = New FileMerge.MergeForm
+            RunTab = Me.TabControl1.TabPages.Add(RunSource)
+            RunLoaded = True
         Else
-            If CType(CachedTab, BSCGV.BSTabPage.TabPage).IsDisposed = False Then
-                Me.TabControl1.TabPages.SetToTabPackShow(CachedTab)
+            If CType(RunTab, BSCGV.BSTabPage.TabPage).IsDisposed = False Then
+                Me.TabControl1.TabPages.SetToTabPackShow(RunTab)
             Else
-                CacheSource = New FileMerge.MergeForm
-                CachedTab = Me.TabControl1.TabPages.Add(CacheSource)
-                Me.TabControl1.TabPages.SetToTabPackShow(CachedTab)
+                RunSource = New FileMerge.MergeForm
+                RunTab = Me.TabControl1.TabPages.Add(RunSource)
+                Me.TabControl1.TabPages.SetToTabPackShow(RunTab)
             End If
         End If
-        TabControlList_Add(CachedTab)
+        TabControlList_Add(RunTab)
     End Sub
 
-    Public Sub ShowFilteredTab()
-        If FilterApplied = False Then
+    Public Sub ShowFilterTab()
+        If FilterLoaded = False Then
             FilterSource = New z.FilterSet
-            FilteredTab = Me.TabControl1.TabPages.Add(FilterSource)
-            FilterApplied = True
+            FilterTab = Me.TabControl1.TabPages.Add(FilterSource)
+            FilterLoaded = True
         Else
-            If CType(FilteredTab, BSCGV.BSTabPage.TabPage).IsDisposed = False Then
-                Me.TabControl1.TabPages.SetToTabPackShow(FilteredTab)
+            If CType(FilterTab, BSCGV.BSTabPage.TabPage).IsDisposed = False Then
+                Me.TabControl1.TabPages.SetToTabPackShow(FilterTab)
             Else
                 FilterSource = New z.FilterSet
-                FilteredTab = Me.TabControl1.TabPages.Add(FilterSource)
-                Me.TabControl1.TabPages.SetToTabPackShow(FilteredTab)
+                FilterTab = Me.TabControl1.TabPages.Add(FilterSource)
+                Me.TabControl1.TabPages.SetToTabPackShow(FilterTab)
             End If
         End If
-        TabControlList_Add(FilteredTab)
+        TabControlList_Add(FilterTab)
     End Sub
 
     Public Sub ShowTemplateTab()
-        If TemplateApplied = False Then
+        If TemplateLoaded = False Then
             TemplateSource = New aa.TemplateStore
             TemplateTab = Me.TabControl1.TabPages.Add(TemplateSource)
-            TemplateApplied = True
+            TemplateLoaded = True
         Else
             If CType(TemplateTab, BSCGV.BSTabPage.TabPage).IsDisposed = False Then
                 Me.TabControl1.TabPages.SetToTabPackShow(TemplateTab)
@@ -231,33 +231,33 @@ Partial Class MainForm
     End Sub
 
     Private Sub 关于AToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 关于AToolStripMenuItem1.Click
-        Dim T As New ac.AboutForm
-        T.ShowDialog()
+        Dim about As New ac.AboutForm
+        about.ShowDialog()
     End Sub
 
     Private Sub 联系客服QToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 联系客服QToolStripMenuItem1.Click
         Process.Start("")
     End Sub
 
-    Public Sub ShowOptions()
-        If OptionsApplied = False Then
-            OptionSource = New App.Forms.MainForm
-            OptionsTab = Me.TabControl1.TabPages.Add(OptionSource)
-            OptionsApplied = True
+    Public Sub ShowHelpTab()
+        If HelpLoaded = False Then
+            HelpSource = New App.Forms.MainForm
+            HelpTab = Me.TabControl1.TabPages.Add(HelpSource)
+            HelpLoaded = True
         Else
-            If CType(OptionsTab, BSCGV.BSTabPage.TabPage).IsDisposed = False Then
-                Me.TabControl1.TabPages.SetToTabPackShow(OptionsTab)
+            If CType(HelpTab, BSCGV.BSTabPage.TabPage).IsDisposed = False Then
+                Me.TabControl1.TabPages.SetToTabPackShow(HelpTab)
             Else
-                OptionSource = New App.Forms.MainForm
-                OptionsTab = Me.TabControl1.TabPages.Add(OptionSource)
-                Me.TabControl1.TabPages.SetToTabPackShow(OptionsTab)
+                HelpSource = New App.Forms.MainForm
+                HelpTab = Me.TabControl1.TabPages.Add(HelpSource)
+                Me.TabControl1.TabPages.SetToTabPackShow(HelpTab)
             End If
         End If
-        TabControlList_Add(OptionsTab)
+        TabControlList_Add(HelpTab)
     End Sub
 
     Private Sub 查看帮助HToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 查看帮助HToolStripMenuItem.Click
-        ShowOptions()
+        ShowHelpTab()
     End Sub
 
 End Class

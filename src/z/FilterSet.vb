@@ -1,6 +1,6 @@
 Namespace z
 ''' <summary>
-''' A plain page; nothing opens it yet (MainForm.ShowFilteredTab has no caller).
+''' A plain page; nothing opens it yet (MainForm.ShowFilterTab has no caller).
 ''' </summary>
 Friend Class FilterSet
     Inherits System.Windows.Forms.Form

@@ -84,11 +84,11 @@ Friend Class MergeForm
     End Sub
 
     Private Sub BsButtonEX3_Click(sender As System.Object, e As System.EventArgs) Handles BsButtonEX3.Click
-        My.Forms.Views_MainForm.ShowCachedTab()
+        My.Forms.Views_MainForm.ShowRunTab()
     End Sub
 
     Private Sub BsButtonEX2_Click(sender As System.Object, e As System.EventArgs) Handles BsButtonEX2.Click
-        My.Forms.Views_MainForm.InitializeTabs()
+        My.Forms.Views_MainForm.ShowFileListTab()
     End Sub
 End Class
 End Namespace
