@@ -43,7 +43,7 @@ Public Class PagesTests
     Public Sub AboutMenuShowsTheTitleAndVersion()
         RunOnUi(Sub()
                     Dim window As Views.MainForm = ShownMainWindow()
-                    Dim about = Assert.IsType(Of ac.AboutForm)(Assert.Single(Answering(Sub(box) CType(box, ac.AboutForm).BsButtonEX1.PerformClick(),
+                    Dim about = Assert.IsType(Of App.Dialogs.AboutForm)(Assert.Single(Answering(Sub(box) CType(box, App.Dialogs.AboutForm).BsButtonEX1.PerformClick(),
                                                                                       Sub() window.关于AToolStripMenuItem1.PerformClick())))
                     Assert.NotEqual("", about.Label1.Text)
                     Assert.Matches(New Regex("^版本 \d+\.\d+\.\d+\.\d+$"), about.Label2.Text)

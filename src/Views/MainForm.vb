@@ -130,14 +130,14 @@ Partial Class MainForm
 
     Public Sub ShowFilterTab()
         If FilterLoaded = False Then
-            FilterSource = New z.FilterSet
+            FilterSource = New App.Forms.FilterSet
             FilterTab = Me.TabControl1.TabPages.Add(FilterSource)
             FilterLoaded = True
         Else
             If CType(FilterTab, BSCGV.BSTabPage.TabPage).IsDisposed = False Then
                 Me.TabControl1.TabPages.SetToTabPackShow(FilterTab)
             Else
-                FilterSource = New z.FilterSet
+                FilterSource = New App.Forms.FilterSet
                 FilterTab = Me.TabControl1.TabPages.Add(FilterSource)
                 Me.TabControl1.TabPages.SetToTabPackShow(FilterTab)
             End If
@@ -147,14 +147,14 @@ Partial Class MainForm
 
     Public Sub ShowTemplateTab()
         If TemplateLoaded = False Then
-            TemplateSource = New aa.TemplateStore
+            TemplateSource = New App.Forms.TemplateStore
             TemplateTab = Me.TabControl1.TabPages.Add(TemplateSource)
             TemplateLoaded = True
         Else
             If CType(TemplateTab, BSCGV.BSTabPage.TabPage).IsDisposed = False Then
                 Me.TabControl1.TabPages.SetToTabPackShow(TemplateTab)
             Else
-                TemplateSource = New aa.TemplateStore
+                TemplateSource = New App.Forms.TemplateStore
                 TemplateTab = Me.TabControl1.TabPages.Add(TemplateSource)
                 Me.TabControl1.TabPages.SetToTabPackShow(TemplateTab)
             End If
@@ -231,7 +231,7 @@ Partial Class MainForm
     End Sub
 
     Private Sub 关于AToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 关于AToolStripMenuItem1.Click
-        Dim about As New ac.AboutForm
+        Dim about As New App.Dialogs.AboutForm
         about.ShowDialog()
     End Sub
 

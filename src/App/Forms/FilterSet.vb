@@ -1,4 +1,4 @@
-Namespace z
+Namespace App.Forms
 ''' <summary>
 ''' A plain page; nothing opens it yet (MainForm.ShowFilterTab has no caller).
 ''' </summary>

@@ -1,4 +1,4 @@
-Namespace ac
+Namespace App.Dialogs
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class AboutForm
     Inherits System.Windows.Forms.Form

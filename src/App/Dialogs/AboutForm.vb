@@ -1,4 +1,4 @@
-Namespace ac
+Namespace App.Dialogs
 Friend Class AboutForm
     Private Sub AboutForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Label1.Text = My.Application.Info.Title

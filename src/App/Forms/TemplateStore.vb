@@ -1,4 +1,4 @@
-Namespace aa
+Namespace App.Forms
 ''' <summary>
 ''' A plain page; nothing opens it yet (MainForm.ShowTemplateTab has no caller).
 ''' </summary>
