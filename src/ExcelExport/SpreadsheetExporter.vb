@@ -15,16 +15,16 @@ Namespace ExcelExport
         ''' .xls 超过60000行时分成多个文件导出
         ''' </summary>
         ''' <returns>bool 是否成功</returns>
-        Public Shared Function TryExportWorkbook(ByVal targetData As Object, ByVal templateExcel As Object, ByRef errorInfo As String) As Boolean
+        Public Shared Function TryExportWorkbook(ByVal targetData As Object, ByVal outputFile As Object, ByRef errorInfo As String) As Boolean
             Dim ret As Boolean
-            ' Despite its name, templateExcel is the output path, and its extension picks the
-            ' format. The match is case-sensitive, so ".XLSX" falls to the error branch.
-            Dim extension As String = Path.GetExtension(CStr(templateExcel))
+            ' The output path's extension picks the format. The match is case-sensitive, so ".XLSX"
+            ' falls to the error branch.
+            Dim extension As String = Path.GetExtension(CStr(outputFile))
             If extension = ".xlsx" Then
                 Try
                     ' .xlsx output is never split; all rows go to one sheet.
-                    Dim hssfworkbook As New XSSFWorkbook
-                    Dim sheet As XSSFSheet = DirectCast(hssfworkbook.CreateSheet("FORMAT"), XSSFSheet)
+                    Dim workbook As New XSSFWorkbook
+                    Dim sheet As XSSFSheet = DirectCast(workbook.CreateSheet("FORMAT"), XSSFSheet)
                     Dim headRow As XSSFRow = DirectCast(sheet.CreateRow(0), XSSFRow)
                     Dim table As DataTable = DirectCast(targetData, DataTable)
 
@@ -46,9 +46,9 @@ Namespace ExcelExport
                     ' the file in one write.
                     Dim ms As New MemoryStream
 
-                    hssfworkbook.Write(ms)
-                    TrySaveBytesToFile(ms, templateExcel)
-                    hssfworkbook = Nothing
+                    workbook.Write(ms)
+                    TrySaveBytesToFile(ms, outputFile)
+                    workbook = Nothing
                     ms.Close()
                     ms.Dispose()
                     ret = True
@@ -83,14 +83,14 @@ Namespace ExcelExport
                         Dim ms As New MemoryStream
 
                         hssfworkbook.Write(ms)
-                        TrySaveBytesToFile(ms, templateExcel)
+                        TrySaveBytesToFile(ms, outputFile)
                         hssfworkbook = Nothing
                         ms.Close()
                         ms.Dispose()
                         ret = True
                     Else
                         '超过60000行，分文件导出
-                        ret = TryExportHssfWorkbook(targetData, templateExcel)
+                        ret = TryExportHssfWorkbook(targetData, outputFile)
                     End If
                 Catch ex As Exception
                     errorInfo = ex.ToString
@@ -108,15 +108,14 @@ Namespace ExcelExport
         ''' <summary>
         ''' 把DataTable导出到多个.xls文件，每个文件最多60000行
         ''' </summary>
-        Public Shared Function TryExportHssfWorkbook(ByVal targetData As Object, ByVal templateExcel As Object) As Boolean
+        Public Shared Function TryExportHssfWorkbook(ByVal targetData As Object, ByVal outputFile As Object) As Boolean
             ' There is no Try here, so any failure reaches the caller's Catch.
-            Dim ret As Boolean
             Dim rowTotal As Long = 0
             Dim pageCount As Long = 0
             Dim table As DataTable = DirectCast(targetData, DataTable)
             ' Integer division drops the fraction, so pages 0 to pageCount cover every row and no
             ' more. For example, 100,000 rows give 99,999 \ 60,000 = 1, so two files are written.
-            pageCount = CLng((table.Rows.Count - 1) \ 60000)
+            pageCount = (table.Rows.Count - 1) \ 60000
             rowTotal = table.Rows.Count
 
             For page As Long = 0 To pageCount
@@ -152,21 +151,19 @@ Namespace ExcelExport
                 hssfworkbook.Write(ms)
                 ' Each page gets its own file, named from the given path plus the page number, so
                 ' nothing is written at the bare given path.
-                TrySaveBytesToFile(ms, CStr(templateExcel) & StringTable.cnk(4964) & CStr(page) & StringTable.cnk(4970))
+                TrySaveBytesToFile(ms, CStr(outputFile) & StringTable.cnk(4964) & CStr(page) & StringTable.cnk(4970))
                 hssfworkbook = Nothing
                 ms.Close()
                 ms.Dispose()
             Next
 
-            ret = True
-            Return ret
+            Return True
         End Function
 
         ''' <summary>
         ''' 把内存流写入文件
         ''' </summary>
         Public Shared Function TrySaveBytesToFile(ByVal stream As Object, ByVal filePath As Object) As Boolean
-            Dim ret As Boolean
             ' FileMode.Create replaces any existing file at this path.
             Dim fs As New FileStream(CStr(filePath), FileMode.Create, FileAccess.Write)
             ' ToArray copies the whole stream no matter where its position is.
@@ -180,8 +177,7 @@ Namespace ExcelExport
                 fs.Dispose()
             End Try
             data = Nothing
-            ret = True
-            Return ret
+            Return True
         End Function
 
         ''' <summary>
@@ -190,7 +186,7 @@ Namespace ExcelExport
         Public Shared Function TryImportToDataTable(ByVal excelFile As Object, ByRef table As DataTable, ByRef errorInfo As String) As Boolean
             Dim ret As Boolean
             Dim filePath As String = CStr(excelFile)
-            Dim extension As String = Path.GetExtension(CStr(excelFile))
+            Dim extension As String = Path.GetExtension(filePath)
             Try
                 If extension = ".xlsx" Then
                     Try
@@ -287,7 +283,6 @@ Namespace ExcelExport
         ''' 把DataGridView的内容转成DataTable，列名取列标题
         ''' </summary>
         Public Shared Function BuildDataTableFromGrid(ByVal grid As Object) As DataTable
-            Dim result As DataTable
             Dim dt As New DataTable
             Dim view As DataGridView = DirectCast(grid, DataGridView)
 
@@ -307,8 +302,7 @@ Namespace ExcelExport
                 dt.Rows.Add(row)
             Next
 
-            result = dt
-            Return result
+            Return dt
         End Function
 
         ''' <summary>
@@ -316,17 +310,13 @@ Namespace ExcelExport
         ''' </summary>
         ''' <returns>bool 导出的文件是否存在</returns>
         Public Function ExportWithTemplate(ByVal data As DataTable, ByVal templateFile As String, ByVal partTwoValue As String, ByVal partOneValue As String, ByVal saveFile As String) As Boolean
-            Dim ret As Boolean
-            Dim table As DataTable = data
-
             '序号
-            For i As Integer = 0 To table.Rows.Count - 1
+            For i As Integer = 0 To data.Rows.Count - 1
                 ' This overwrites column 0 of the caller's table in place, so that column must
                 ' accept an integer.
-                table.Rows(i)(0) = i + 1
+                data.Rows(i)(0) = i + 1
             Next
 
-            Dim templatePath As String = templateFile
             Dim container As New SheetFormatterContainer
 
             Dim partOne As New PartFormatterBuilder
@@ -338,7 +328,7 @@ Namespace ExcelExport
             container.AppendFormatterBuilder(partTwo)
 
             ' Select() with no filter returns every row, in table order.
-            Dim tableBuilder As New TableFormatterBuilder(Of DataRow)(table.Select(), StringTable.cnk(5122))
+            Dim tableBuilder As New TableFormatterBuilder(Of DataRow)(data.Select(), StringTable.cnk(5122))
             tableBuilder.AddFormatters(New Dictionary(Of String, Func(Of DataRow, Object)) From {
                 {StringTable.cnk(5122), Function(row As DataRow) row(StringTable.cnk(7836))},
                 {StringTable.cnk(5130), Function(row As DataRow) row(StringTable.cnk(11984))},
@@ -353,20 +343,13 @@ Namespace ExcelExport
             Dim excelFile As String = ""
             ' Any export exception is swallowed and only False is returned, with no error text.
             Try
-                excelFile = Export.ToExcelWithTemplate(templatePath, StringTable.cnk(5242), container, saveFile)
+                excelFile = Export.ToExcelWithTemplate(templateFile, StringTable.cnk(5242), container, saveFile)
             Catch ex As Exception
-                ret = False
-                Return ret
+                Return False
             End Try
 
             ' Success is judged only by whether the path returned by the export exists.
-            If File.Exists(excelFile) Then
-                ret = True
-            Else
-                ret = False
-            End If
-
-            Return ret
+            Return File.Exists(excelFile)
         End Function
 
     End Class
